@@ -218,7 +218,7 @@ Public Class MailSettingsForm
 
     End Sub
 
-    Private Sub ELBERENTechnology_Click(sender As Object, e As EventArgs)
+    Private Sub ELBERENTechnology_Click(sender As Object, e As EventArgs) Handles Label8.Click
         Forms2.Forms.AboutBox1.Show()
     End Sub
 End Class

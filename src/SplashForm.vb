@@ -9,19 +9,19 @@ Public Class SplashForm
     Private Sub CloseTimer_Tick(sender As Object, e As EventArgs) Handles CloseTimer.Tick
         ' Stop first so the timer cannot tick again while this form closes.
         CloseTimer.Stop()                       'Timer with event action
-        Form1.Show()
+        SplashForm2.Show()
         Me.Close()
     End Sub
 
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
         CloseTimer.Stop()
-        Form1.Show()
+        SplashForm2.Show()
         Me.Close()
     End Sub
 
     Private Sub SplashForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CloseTimer.Stop()
-        Form1.Show()
+        SplashForm2.Show()
         Me.Close()
     End Sub
 End Class

@@ -9,7 +9,7 @@ Public Class SplashForm2
   Private Sub DisplayTimer_Tick(sender As Object, e As EventArgs) Handles DisplayTimer.Tick
     ' Stopping first makes the handoff run once.
     DisplayTimer.Stop()
-    End_List.Show()
+    MailSettingsForm.Show()
     Me.Close()
   End Sub
 

@@ -21,8 +21,8 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
-            ' The splash is the main form. It closes itself after End_List is shown, and End_List
-            ' keeps the application alive.
+            ' The splash is the main form. It closes itself after MailSettingsForm is shown, and
+            ' MailSettingsForm keeps the application alive.
             Me.MainForm = My.Forms.SplashForm2
         End Sub
 
