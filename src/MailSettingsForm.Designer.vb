@@ -95,7 +95,7 @@ Partial Class MailSettingsForm
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(160, 50)
         Me.Button1.TabIndex = 10
-        Me.Button1.Text = "Send Test Email"
+        Me.Button1.Text = "Save Account Setting"
         Me.Button1.UseVisualStyleBackColor = True
         '
         'TextBox1
@@ -139,7 +139,7 @@ Partial Class MailSettingsForm
         Me.ServerAddress.Name = "ServerAddress"
         Me.ServerAddress.Size = New System.Drawing.Size(157, 51)
         Me.ServerAddress.TabIndex = 8
-        Me.ServerAddress.Text = "Save Account Setting"
+        Me.ServerAddress.Text = "Send Test Email"
         Me.ServerAddress.UseVisualStyleBackColor = True
         '
         'Label4

@@ -113,7 +113,7 @@ Public Class MailSettingsForm
             ' Set sender
             If Penerima.Text.Trim() <> String.Empty And FromA.Text.Trim() <> String.Empty Then
                 ' Builds the sender as "Name<box@host>". Both parts must be non-empty to get here.
-                kmsk = Penerima.Text.Trim() + "<" + FromA.Text.Trim() + ">"
+                kmsk = FromA.Text.Trim() + "<" + Penerima.Text.Trim() + ">"
                 oMail.From = New MailAddress(kmsk)
             Else
                 EnableButtons()
@@ -136,9 +136,9 @@ Public Class MailSettingsForm
             ' The choice is made from the combo text, not the index. Typed text matching one of
             ' these names also works, and anything else stops with a prompt.
             If ComboBox1.Text.Trim = "Plain" Then
-                oServer.ConnectType = SmtpConnectType.ConnectDirectSSL
-            ElseIf ComboBox1.Text.Trim = "SSL" Then
                 oServer.ConnectType = SmtpConnectType.ConnectNormal
+            ElseIf ComboBox1.Text.Trim = "SSL" Then
+                oServer.ConnectType = SmtpConnectType.ConnectDirectSSL
             ElseIf ComboBox1.Text.Trim = "Auto Detect" Then
                 oServer.ConnectType = SmtpConnectType.ConnectSSLAuto
             ElseIf ComboBox1.Text.Trim = "TLS" Then
