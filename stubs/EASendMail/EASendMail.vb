@@ -1,6 +1,5 @@
 ' Stand-in for the EASendMail library, which no registry serves. Only the members that the
 ' program calls; SendMail hands the message on to MailKit.
-Imports System.Collections.Generic
 Imports MailKit.Net.Smtp
 Imports MailKit.Security
 Imports MimeKit

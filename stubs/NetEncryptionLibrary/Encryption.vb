@@ -1,8 +1,6 @@
 ' Stand-in for Kellerman Software's .NET Encryption Library, which no registry serves. Only the
 ' members that the program calls: AES from the framework, with keys derived from the password and
 ' a message authentication code, so that damaged text or a wrong password throws.
-Imports System
-Imports System.Linq
 Imports System.Security.Cryptography
 
 Namespace KellermanSoftware.NetEncryptionLibrary
