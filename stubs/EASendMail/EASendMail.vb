@@ -55,15 +55,9 @@ Namespace EASendMail
         Public Sub SendMail(ByVal server As SmtpServer, ByVal mail As SmtpMail)
             Dim message As New MimeMessage()
             message.From.Add(mail.From.Mailbox)
-            For Each address In mail.To
-                message.To.Add(address.Mailbox)
-            Next
-            For Each address In mail.Cc
-                message.Cc.Add(address.Mailbox)
-            Next
-            For Each address In mail.Bcc
-                message.Bcc.Add(address.Mailbox)
-            Next
+            message.To.AddRange(mail.To.Select(Function(address) address.Mailbox))
+            message.Cc.AddRange(mail.Cc.Select(Function(address) address.Mailbox))
+            message.Bcc.AddRange(mail.Bcc.Select(Function(address) address.Mailbox))
             message.Subject = mail.Subject
             Dim body As New TextPart("html")
             body.SetText(If(mail.Charset, "UTF-8"), mail.HtmlBody)
