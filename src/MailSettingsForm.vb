@@ -77,7 +77,7 @@ Public Class MailSettingsForm
             Config.Settings.ServerAddress = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, ServerA.Text.Trim())
             Config.Settings.Port = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox3.Text.Trim())
             Config.Settings.Username = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox2.Text.Trim())
-            Config.Settings.Password = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox4.Text.Trim())
+            Config.Settings.Password = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox4.Text)
             ' The stored value is the index, not the text. It is -1 when nothing in the list is
             ' selected.
             Config.Settings.ConnecitonType = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, ComboBox1.SelectedIndex)
@@ -168,8 +168,8 @@ Public Class MailSettingsForm
                 Exit Sub
             End If
             If Not TextBox4.Text = String.Empty Then
-                ' The password is not trimmed here, so leading or trailing spaces are sent as
-                ' typed. The save on closing trims them.
+                ' The password is not trimmed, so leading or trailing spaces are sent and saved as
+                ' typed.
                 oServer.Password = TextBox4.Text
             Else
                 EnableButtons()

@@ -19,6 +19,8 @@ Module NetworkHelper
             Return False
         Catch
             Return False
+        Finally
+            netPing.Dispose()
         End Try
     End Function
 
@@ -91,9 +93,6 @@ Module NetworkHelper
         ' convert characters in string into unicode
         '
         nC = 0
-        ' Punctuation is stripped first, so DecodeUtf8 returns the input only when it had none of
-        ' those characters.
-        sData = StripNoiseTokens(sData)
         For nC = 1 To Len(sData)
             lChar = AscW(Mid(sData, nC, 1))
             If lChar < &H80 Then

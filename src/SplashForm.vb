@@ -21,7 +21,5 @@ Public Class SplashForm
 
     Private Sub SplashForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CloseTimer.Stop()
-        SplashForm2.Show()
-        Me.Close()
     End Sub
 End Class

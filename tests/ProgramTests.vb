@@ -43,6 +43,15 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
+    Public Sub OlderSplashStaysUpUntilItsTimerThenOpensSplashForm2()
+        Dim splash = My.Forms.SplashForm
+        splash.Show()
+        Assert.True(splash.Visible)
+        PumpUntil(Function() splash.IsDisposed)
+        Assert.True(Application.OpenForms.OfType(Of SplashForm2)().Single().Visible)
+    End Sub
+
+    <Fact>
     Public Sub LoadFillsFieldsFromEncryptedSettings()
         Dim s = Config.Settings
         s.ToName = Encrypt("to@example.test")
@@ -121,6 +130,7 @@ Public Class ProgramTests
     <Fact>
     Public Sub Utf8EncodeThenDecodeKeepsAccentedLetters()
         Assert.Equal("Café crème à Zürich", NetworkHelper.DecodeUtf8(NetworkHelper.EncodeUtf8("Café crème à Zürich")))
+        Assert.Equal("o'neil_1@example.test", NetworkHelper.DecodeUtf8(NetworkHelper.EncodeUtf8("o'neil_1@example.test")))
     End Sub
 
     <Fact>
