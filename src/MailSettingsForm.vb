@@ -44,16 +44,16 @@ Public Class MailSettingsForm
         ' If one field fails to decrypt or convert, it and every later field keep their defaults,
         ' and the earlier fields keep their loaded values.
         Try
-            TextBox1.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, Config.Settings.ToName)
-            Penerima.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, Config.Settings.FromName)
-            FromA.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, Config.Settings.FromAddress)
-            ServerA.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, Config.Settings.ServerAddress)
-            TextBox3.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, Config.Settings.Port)
-            TextBox2.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, Config.Settings.Username)
-            TextBox4.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, Config.Settings.Password)
+            TextBox1.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.ToName)
+            Penerima.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.FromName)
+            FromA.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.FromAddress)
+            ServerA.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.ServerAddress)
+            TextBox3.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.Port)
+            TextBox2.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.Username)
+            TextBox4.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.Password)
             ' The decrypted string is converted implicitly to an index. A non-numeric value throws
             ' and ends the loading here.
-            ComboBox1.SelectedIndex = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, Config.Settings.ConnecitonType)
+            ComboBox1.SelectedIndex = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.ConnecitonType)
         Catch
         End Try
         Application.DoEvents()
@@ -71,17 +71,17 @@ Public Class MailSettingsForm
         ' MsgBox returns 6 for Yes. The prompt runs on every close, whatever closed the form.
         NetworkHelper.RetryCount = MsgBox("Do you want save setting account ? ? ?", vbYesNo + vbQuestion, "Mail Client")
         If NetworkHelper.RetryCount = 6 Then
-            Config.Settings.ToName = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox1.Text.Trim())
-            Config.Settings.FromName = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, Penerima.Text.Trim())
-            Config.Settings.FromAddress = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, FromA.Text.Trim())
-            Config.Settings.ServerAddress = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, ServerA.Text.Trim())
-            Config.Settings.Port = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox3.Text.Trim())
-            Config.Settings.Username = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox2.Text.Trim())
-            Config.Settings.Password = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox4.Text)
+            My.Settings.ToName = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox1.Text.Trim())
+            My.Settings.FromName = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, Penerima.Text.Trim())
+            My.Settings.FromAddress = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, FromA.Text.Trim())
+            My.Settings.ServerAddress = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, ServerA.Text.Trim())
+            My.Settings.Port = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox3.Text.Trim())
+            My.Settings.Username = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox2.Text.Trim())
+            My.Settings.Password = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox4.Text)
             ' The stored value is the index, not the text. It is -1 when nothing in the list is
             ' selected.
-            Config.Settings.ConnecitonType = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, ComboBox1.SelectedIndex)
-            Config.Settings.Save()
+            My.Settings.ConnecitonType = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, ComboBox1.SelectedIndex)
+            My.Settings.Save()
         End If
     End Sub
 
@@ -219,6 +219,6 @@ Public Class MailSettingsForm
     End Sub
 
     Private Sub ELBERENTechnology_Click(sender As Object, e As EventArgs) Handles Label8.Click
-        Forms2.Forms.AboutBox1.Show()
+        My.Forms.AboutBox1.Show()
     End Sub
 End Class

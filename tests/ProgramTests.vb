@@ -29,7 +29,7 @@ Public Class ProgramTests
     End Function
 
     Private Shared Function SavedSettings() As String()
-        Dim s = Config.Settings
+        Dim s = My.Settings
         Return {s.ToName, s.FromName, s.FromAddress, s.ServerAddress, s.Port, s.Username, s.Password, s.ConnecitonType}
     End Function
 
@@ -53,7 +53,7 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub LoadFillsFieldsFromEncryptedSettings()
-        Dim s = Config.Settings
+        Dim s = My.Settings
         s.ToName = Encrypt("to@example.test")
         s.FromName = Encrypt("me@example.test")
         s.FromAddress = Encrypt("Me")
@@ -83,7 +83,7 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub SaveAccountSettingAnsweredNoLeavesSettingsUnchanged()
-        Config.Settings.ToName = Encrypt("old@example.test")
+        My.Settings.ToName = Encrypt("old@example.test")
         Dim before = SavedSettings()
         Dim form = OpenFilled(2525)
         Answer("No")
