@@ -68,9 +68,9 @@ Public Class MailSettingsForm
 
 
     Private Sub MailSettingsForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        ' MsgBox returns 6 for Yes. The prompt runs on every close, whatever closed the form.
-        NetworkHelper.RetryCount = MsgBox("Do you want save setting account ? ? ?", vbYesNo + vbQuestion, "Mail Client")
-        If NetworkHelper.RetryCount = 6 Then
+        ' The prompt runs on every close, whatever closed the form.
+        NetworkHelper.MsgBoxAnswer = MsgBox("Do you want save setting account ? ? ?", vbYesNo + vbQuestion, "Mail Client")
+        If NetworkHelper.MsgBoxAnswer = MsgBoxResult.Yes Then
             My.Settings.ToName = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox1.Text.Trim())
             My.Settings.FromName = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, Penerima.Text.Trim())
             My.Settings.FromAddress = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, FromA.Text.Trim())
@@ -106,7 +106,7 @@ Public Class MailSettingsForm
                 oMail.To.Add(New MailAddress(kmsk))
             Else
                 EnableButtons()
-                NetworkHelper.RetryCount = MsgBox("Please Your Mail Account !", vbExclamation, "Mail Client")
+                NetworkHelper.MsgBoxAnswer = MsgBox("Please Your Mail Account !", vbExclamation, "Mail Client")
                 Exit Sub
             End If
 
@@ -117,7 +117,7 @@ Public Class MailSettingsForm
                 oMail.From = New MailAddress(kmsk)
             Else
                 EnableButtons()
-                NetworkHelper.RetryCount = MsgBox("Please Your Mail Account !", vbExclamation, "Mail Client")
+                NetworkHelper.MsgBoxAnswer = MsgBox("Please Your Mail Account !", vbExclamation, "Mail Client")
                 Exit Sub
             End If
 
@@ -147,7 +147,7 @@ Public Class MailSettingsForm
                 oServer.ConnectType = SmtpConnectType.ConnectTryTLS
             Else
                 EnableButtons()
-                NetworkHelper.RetryCount = MsgBox("Please Select Connection Type !", vbExclamation, "Mail Client")
+                NetworkHelper.MsgBoxAnswer = MsgBox("Please Select Connection Type !", vbExclamation, "Mail Client")
                 Exit Sub
             End If
             If Not TextBox3.Text.Trim() = String.Empty Then
@@ -156,7 +156,7 @@ Public Class MailSettingsForm
                 oServer.Port = TextBox3.Text.Trim()
             Else
                 EnableButtons()
-                NetworkHelper.RetryCount = MsgBox("Please Input Port Number !", vbExclamation, "Mail Client")
+                NetworkHelper.MsgBoxAnswer = MsgBox("Please Input Port Number !", vbExclamation, "Mail Client")
                 Exit Sub
             End If
 
@@ -164,7 +164,7 @@ Public Class MailSettingsForm
                 oServer.User = TextBox2.Text.Trim()
             Else
                 EnableButtons()
-                NetworkHelper.RetryCount = MsgBox("Please Your User Name !", vbExclamation, "Mail Client")
+                NetworkHelper.MsgBoxAnswer = MsgBox("Please Your User Name !", vbExclamation, "Mail Client")
                 Exit Sub
             End If
             If Not TextBox4.Text = String.Empty Then
@@ -173,18 +173,18 @@ Public Class MailSettingsForm
                 oServer.Password = TextBox4.Text
             Else
                 EnableButtons()
-                NetworkHelper.RetryCount = MsgBox("Please Your Password !", vbExclamation, "Mail Client")
+                NetworkHelper.MsgBoxAnswer = MsgBox("Please Your Password !", vbExclamation, "Mail Client")
                 Exit Sub
             End If
 
             ' Send email
             oSmtp.SendMail(oServer, oMail)
             EnableButtons()
-            NetworkHelper.RetryCount = MsgBox("Success ! Please Check You Mail Client ", vbInformation, "Mail Client")
+            NetworkHelper.MsgBoxAnswer = MsgBox("Success ! Please Check You Mail Client ", vbInformation, "Mail Client")
 
         Catch ex As Exception
             EnableButtons()
-            NetworkHelper.RetryCount = MsgBox("Sending Failed ! Please Check You Account Setting ", vbExclamation, "Mail Client")
+            NetworkHelper.MsgBoxAnswer = MsgBox("Sending Failed ! Please Check You Account Setting ", vbExclamation, "Mail Client")
         End Try
 
     End Sub

@@ -1,7 +1,7 @@
 Module NetworkHelper
     Friend SessionToken As String
     Friend ServerAddress As String
-    Friend RetryCount As Integer
+    Friend MsgBoxAnswer As Integer
     Friend EncryptionPassword As String = "qazplm"
     Friend EncryptionProvider As Integer = 5
     Friend Encryptor As KellermanSoftware.NetEncryptionLibrary.Encryption = New KellermanSoftware.NetEncryptionLibrary.Encryption("IxlaVel", "2015")
