@@ -27,7 +27,7 @@ Partial Public NotInheritable Class SplashForm
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.TitleLabel = New System.Windows.Forms.Label()
         Me.CloseTimer = New System.Windows.Forms.Timer(Me.components)
-        Me.VersionLabel = New System.Windows.Forms.Label()
+        Me.DescriptionLabel = New System.Windows.Forms.Label()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -58,16 +58,16 @@ Partial Public NotInheritable Class SplashForm
         '
         Me.CloseTimer.Interval = 2000
         '
-        'VersionLabel
+        'DescriptionLabel
         '
-        Me.VersionLabel.AutoSize = True
-        Me.VersionLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.VersionLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(152, Byte), Integer))
-        Me.VersionLabel.Location = New System.Drawing.Point(142, 20)
-        Me.VersionLabel.Name = "Label2"
-        Me.VersionLabel.Size = New System.Drawing.Size(311, 32)
-        Me.VersionLabel.TabIndex = 126
-        Me.VersionLabel.Text = "Mail sending application"
+        Me.DescriptionLabel.AutoSize = True
+        Me.DescriptionLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DescriptionLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(152, Byte), Integer))
+        Me.DescriptionLabel.Location = New System.Drawing.Point(142, 20)
+        Me.DescriptionLabel.Name = "Label2"
+        Me.DescriptionLabel.Size = New System.Drawing.Size(311, 32)
+        Me.DescriptionLabel.TabIndex = 126
+        Me.DescriptionLabel.Text = "Mail sending application"
         '
         'SplashForm
         '
@@ -76,7 +76,7 @@ Partial Public NotInheritable Class SplashForm
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(468, 105)
         Me.ControlBox = False
-        Me.Controls.Add(Me.VersionLabel)
+        Me.Controls.Add(Me.DescriptionLabel)
         Me.Controls.Add(Me.TitleLabel)
         Me.Controls.Add(Me.PictureBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
@@ -92,5 +92,5 @@ Partial Public NotInheritable Class SplashForm
     Private WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents TitleLabel As System.Windows.Forms.Label
     Friend WithEvents CloseTimer As System.Windows.Forms.Timer
-    Friend WithEvents VersionLabel As System.Windows.Forms.Label
+    Friend WithEvents DescriptionLabel As System.Windows.Forms.Label
 End Class
