@@ -30,15 +30,15 @@ Partial Class MailSettingsForm
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.FromAddress = New System.Windows.Forms.Label()
         Me.Des2 = New System.Windows.Forms.Label()
-        Me.ServerAddress = New System.Windows.Forms.Button()
+        Me.SendButton = New System.Windows.Forms.Button()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.C = New System.Windows.Forms.Label()
         Me.Acc = New System.Windows.Forms.Label()
-        Me.Penerima = New System.Windows.Forms.TextBox()
+        Me.AccountEmailTextBox = New System.Windows.Forms.TextBox()
         Me.From = New System.Windows.Forms.Label()
-        Me.FromA = New System.Windows.Forms.TextBox()
+        Me.DisplayNameTextBox = New System.Windows.Forms.TextBox()
         Me.Tb = New System.Windows.Forms.Label()
-        Me.ServerA = New System.Windows.Forms.TextBox()
+        Me.ServerTextBox = New System.Windows.Forms.TextBox()
         Me.CtT = New System.Windows.Forms.Label()
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.Label5 = New System.Windows.Forms.Label()
@@ -131,16 +131,16 @@ Partial Class MailSettingsForm
         Me.Des2.TabIndex = 14
         Me.Des2.Text = "Destination To :"
         '
-        'ServerAddress
+        'SendButton
         '
-        Me.ServerAddress.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ServerAddress.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(152, Byte), Integer))
-        Me.ServerAddress.Location = New System.Drawing.Point(51, 370)
-        Me.ServerAddress.Name = "ServerAddress"
-        Me.ServerAddress.Size = New System.Drawing.Size(157, 51)
-        Me.ServerAddress.TabIndex = 8
-        Me.ServerAddress.Text = "Send Test Email"
-        Me.ServerAddress.UseVisualStyleBackColor = True
+        Me.SendButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SendButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(152, Byte), Integer))
+        Me.SendButton.Location = New System.Drawing.Point(51, 370)
+        Me.SendButton.Name = "SendButton"
+        Me.SendButton.Size = New System.Drawing.Size(157, 51)
+        Me.SendButton.TabIndex = 8
+        Me.SendButton.Text = "Send Test Email"
+        Me.SendButton.UseVisualStyleBackColor = True
         '
         'Label4
         '
@@ -172,14 +172,14 @@ Partial Class MailSettingsForm
         Me.Acc.TabIndex = 17
         Me.Acc.Text = "Account Email :"
         '
-        'Penerima
+        'AccountEmailTextBox
         '
-        Me.Penerima.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Penerima.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(152, Byte), Integer))
-        Me.Penerima.Location = New System.Drawing.Point(52, 162)
-        Me.Penerima.Name = "Penerima"
-        Me.Penerima.Size = New System.Drawing.Size(156, 22)
-        Me.Penerima.TabIndex = 1
+        Me.AccountEmailTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.AccountEmailTextBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(152, Byte), Integer))
+        Me.AccountEmailTextBox.Location = New System.Drawing.Point(52, 162)
+        Me.AccountEmailTextBox.Name = "AccountEmailTextBox"
+        Me.AccountEmailTextBox.Size = New System.Drawing.Size(156, 22)
+        Me.AccountEmailTextBox.TabIndex = 1
         '
         'From
         '
@@ -192,14 +192,14 @@ Partial Class MailSettingsForm
         Me.From.TabIndex = 18
         Me.From.Text = "From Display Name :"
         '
-        'FromA
+        'DisplayNameTextBox
         '
-        Me.FromA.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.FromA.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(152, Byte), Integer))
-        Me.FromA.Location = New System.Drawing.Point(52, 215)
-        Me.FromA.Name = "FromA"
-        Me.FromA.Size = New System.Drawing.Size(156, 22)
-        Me.FromA.TabIndex = 2
+        Me.DisplayNameTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DisplayNameTextBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(152, Byte), Integer))
+        Me.DisplayNameTextBox.Location = New System.Drawing.Point(52, 215)
+        Me.DisplayNameTextBox.Name = "DisplayNameTextBox"
+        Me.DisplayNameTextBox.Size = New System.Drawing.Size(156, 22)
+        Me.DisplayNameTextBox.TabIndex = 2
         '
         'Tb
         '
@@ -212,14 +212,14 @@ Partial Class MailSettingsForm
         Me.Tb.TabIndex = 19
         Me.Tb.Text = "Server Address :"
         '
-        'ServerA
+        'ServerTextBox
         '
-        Me.ServerA.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ServerA.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(152, Byte), Integer))
-        Me.ServerA.Location = New System.Drawing.Point(52, 267)
-        Me.ServerA.Name = "ServerA"
-        Me.ServerA.Size = New System.Drawing.Size(156, 22)
-        Me.ServerA.TabIndex = 3
+        Me.ServerTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ServerTextBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(152, Byte), Integer))
+        Me.ServerTextBox.Location = New System.Drawing.Point(52, 267)
+        Me.ServerTextBox.Name = "ServerTextBox"
+        Me.ServerTextBox.Size = New System.Drawing.Size(156, 22)
+        Me.ServerTextBox.TabIndex = 3
         '
         'CtT
         '
@@ -345,15 +345,15 @@ Partial Class MailSettingsForm
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.TextBox2)
         Me.Controls.Add(Me.CtT)
-        Me.Controls.Add(Me.ServerA)
+        Me.Controls.Add(Me.ServerTextBox)
         Me.Controls.Add(Me.Tb)
-        Me.Controls.Add(Me.FromA)
+        Me.Controls.Add(Me.DisplayNameTextBox)
         Me.Controls.Add(Me.From)
-        Me.Controls.Add(Me.Penerima)
+        Me.Controls.Add(Me.AccountEmailTextBox)
         Me.Controls.Add(Me.Acc)
         Me.Controls.Add(Me.C)
         Me.Controls.Add(Me.Label4)
-        Me.Controls.Add(Me.ServerAddress)
+        Me.Controls.Add(Me.SendButton)
         Me.Controls.Add(Me.Des2)
         Me.Controls.Add(Me.FromAddress)
         Me.Controls.Add(Me.TextBox1)
@@ -379,15 +379,15 @@ Partial Class MailSettingsForm
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Private WithEvents FromAddress As System.Windows.Forms.Label
     Friend WithEvents Des2 As System.Windows.Forms.Label
-    Friend WithEvents ServerAddress As System.Windows.Forms.Button
+    Friend WithEvents SendButton As System.Windows.Forms.Button
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents C As System.Windows.Forms.Label
     Friend WithEvents Acc As System.Windows.Forms.Label
-    Friend WithEvents Penerima As System.Windows.Forms.TextBox
+    Friend WithEvents AccountEmailTextBox As System.Windows.Forms.TextBox
     Friend WithEvents From As System.Windows.Forms.Label
-    Friend WithEvents FromA As System.Windows.Forms.TextBox
+    Friend WithEvents DisplayNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents Tb As System.Windows.Forms.Label
-    Friend WithEvents ServerA As System.Windows.Forms.TextBox
+    Friend WithEvents ServerTextBox As System.Windows.Forms.TextBox
     Friend WithEvents CtT As System.Windows.Forms.Label
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label

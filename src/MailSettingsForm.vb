@@ -45,9 +45,9 @@ Public Class MailSettingsForm
         ' and the earlier fields keep their loaded values.
         Try
             TextBox1.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.ToName)
-            Penerima.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.FromName)
-            FromA.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.FromAddress)
-            ServerA.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.ServerAddress)
+            AccountEmailTextBox.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.FromName)
+            DisplayNameTextBox.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.FromAddress)
+            ServerTextBox.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.ServerAddress)
             TextBox3.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.Port)
             TextBox2.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.Username)
             TextBox4.Text = NetworkHelper.Encryptor.DecryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, My.Settings.Password)
@@ -72,9 +72,9 @@ Public Class MailSettingsForm
         NetworkHelper.MsgBoxAnswer = MsgBox("Do you want save setting account ? ? ?", vbYesNo + vbQuestion, "Mail Client")
         If NetworkHelper.MsgBoxAnswer = MsgBoxResult.Yes Then
             My.Settings.ToName = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox1.Text.Trim())
-            My.Settings.FromName = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, Penerima.Text.Trim())
-            My.Settings.FromAddress = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, FromA.Text.Trim())
-            My.Settings.ServerAddress = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, ServerA.Text.Trim())
+            My.Settings.FromName = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, AccountEmailTextBox.Text.Trim())
+            My.Settings.FromAddress = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, DisplayNameTextBox.Text.Trim())
+            My.Settings.ServerAddress = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, ServerTextBox.Text.Trim())
             My.Settings.Port = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox3.Text.Trim())
             My.Settings.Username = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox2.Text.Trim())
             My.Settings.Password = NetworkHelper.Encryptor.EncryptString(NetworkHelper.EncryptionProvider, NetworkHelper.EncryptionPassword, TextBox4.Text)
@@ -86,7 +86,7 @@ Public Class MailSettingsForm
     End Sub
 
 
-    Private Sub ServerAddress_Click(sender As Object, e As EventArgs) Handles ServerAddress.Click
+    Private Sub SendButton_Click(sender As Object, e As EventArgs) Handles SendButton.Click
 
         ' Every exit path below calls EnableButtons before showing its message, so the buttons are
         ' always re-enabled.
@@ -97,13 +97,13 @@ Public Class MailSettingsForm
             Dim oSmtp As New SmtpClient
 
             ' Set receiver information.
-            Dim kmsk As String
+            Dim addressText As String
             oMail.To.Clear()
             oMail.Cc.Clear()
             oMail.Bcc.Clear()
-            kmsk = TextBox1.Text.Trim()
-            If Not kmsk = String.Empty Then
-                oMail.To.Add(New MailAddress(kmsk))
+            addressText = TextBox1.Text.Trim()
+            If Not addressText = String.Empty Then
+                oMail.To.Add(New MailAddress(addressText))
             Else
                 EnableButtons()
                 NetworkHelper.MsgBoxAnswer = MsgBox("Please Your Mail Account !", vbExclamation, "Mail Client")
@@ -111,10 +111,10 @@ Public Class MailSettingsForm
             End If
 
             ' Set sender
-            If Penerima.Text.Trim() <> String.Empty And FromA.Text.Trim() <> String.Empty Then
+            If AccountEmailTextBox.Text.Trim() <> String.Empty And DisplayNameTextBox.Text.Trim() <> String.Empty Then
                 ' Builds the sender as "Name<box@host>". Both parts must be non-empty to get here.
-                kmsk = FromA.Text.Trim() + "<" + Penerima.Text.Trim() + ">"
-                oMail.From = New MailAddress(kmsk)
+                addressText = DisplayNameTextBox.Text.Trim() + "<" + AccountEmailTextBox.Text.Trim() + ">"
+                oMail.From = New MailAddress(addressText)
             Else
                 EnableButtons()
                 NetworkHelper.MsgBoxAnswer = MsgBox("Please Your Mail Account !", vbExclamation, "Mail Client")
@@ -122,16 +122,16 @@ Public Class MailSettingsForm
             End If
 
             ' Set email subject
-            Dim tgl = FormatDateTime(Now(), DateFormat.LongDate)
-            Dim jam = FormatDateTime(Now(), DateFormat.LongTime)
-            oMail.Subject = "SMTP Setting Email: " + tgl + " " + jam
+            Dim dateText = FormatDateTime(Now(), DateFormat.LongDate)
+            Dim timeText = FormatDateTime(Now(), DateFormat.LongTime)
+            oMail.Subject = "SMTP Setting Email: " + dateText + " " + timeText
 
             ' Set email body
             oMail.HtmlBody = "<h2>Trylt!</h2>"
 
             oMail.Charset = "UTF-8"
 
-            Dim oServer = New SmtpServer(ServerA.Text.Trim())
+            Dim oServer = New SmtpServer(ServerTextBox.Text.Trim())
 
             ' The choice is made from the combo text, not the index. Typed text matching one of
             ' these names also works, and anything else stops with a prompt.
@@ -192,7 +192,7 @@ Public Class MailSettingsForm
     Sub DisableButtons()
 
         Button1.Enabled = False 'Povolit tlačítku Ukonči My? False
-        ServerAddress.Enabled = False 'Povolit tlačítku Zpracuj My? False
+        SendButton.Enabled = False 'Povolit tlačítku Zpracuj My? False
         ' Pending paint messages are processed so the disabled buttons show before the send blocks
         ' the UI thread.
         Application.DoEvents()
@@ -202,7 +202,7 @@ Public Class MailSettingsForm
     Sub EnableButtons()
 
         Button1.Enabled = True 'Povolit tlačítku Ukonči My? True
-        ServerAddress.Enabled = True 'Povolit tlačítku Zpracuj My? True
+        SendButton.Enabled = True 'Povolit tlačítku Zpracuj My? True
         Application.DoEvents()
 
     End Sub

@@ -18,9 +18,9 @@ Public Class ProgramTests
         Dim form = My.Forms.MailSettingsForm
         form.Show()
         form.TextBox1.Text = "to@example.test"
-        form.Penerima.Text = "me@example.test"
-        form.FromA.Text = "Me"
-        form.ServerA.Text = "127.0.0.1"
+        form.AccountEmailTextBox.Text = "me@example.test"
+        form.DisplayNameTextBox.Text = "Me"
+        form.ServerTextBox.Text = "127.0.0.1"
         form.TextBox3.Text = port.ToString()
         form.TextBox2.Text = "user"
         form.TextBox4.Text = "secret"
@@ -65,7 +65,7 @@ Public Class ProgramTests
         Dim form = My.Forms.MailSettingsForm
         form.Show()
         Assert.Equal({"to@example.test", "me@example.test", "Me", "smtp.example.test", "587", "user", "secret", "TLS"},
-                     {form.TextBox1.Text, form.Penerima.Text, form.FromA.Text, form.ServerA.Text, form.TextBox3.Text, form.TextBox2.Text, form.TextBox4.Text, form.ComboBox1.Text})
+                     {form.TextBox1.Text, form.AccountEmailTextBox.Text, form.DisplayNameTextBox.Text, form.ServerTextBox.Text, form.TextBox3.Text, form.TextBox2.Text, form.TextBox4.Text, form.ComboBox1.Text})
     End Sub
 
     <Fact>
@@ -142,8 +142,8 @@ Public Class ProgramTests
 
     <Theory>
     <InlineData("TextBox1", "", "Please Your Mail Account !")>
-    <InlineData("Penerima", "", "Please Your Mail Account !")>
-    <InlineData("FromA", "", "Please Your Mail Account !")>
+    <InlineData("AccountEmailTextBox", "", "Please Your Mail Account !")>
+    <InlineData("DisplayNameTextBox", "", "Please Your Mail Account !")>
     <InlineData("ComboBox1", "Bogus", "Please Select Connection Type !")>
     <InlineData("TextBox3", "", "Please Input Port Number !")>
     <InlineData("TextBox2", "", "Please Your User Name !")>
@@ -156,7 +156,7 @@ Public Class ProgramTests
             Press(form, "Send Test Email")
             Assert.Equal({prompt}, Messages)
             Assert.Equal(0, server.ReceivedEmailCount)
-            Assert.True(form.Button1.Enabled And form.ServerAddress.Enabled)
+            Assert.True(form.Button1.Enabled And form.SendButton.Enabled)
         End Using
     End Sub
 
@@ -174,7 +174,7 @@ Public Class ProgramTests
             Press(form, "Send Test Email")
             Assert.Equal({"Sending Failed ! Please Check You Account Setting "}, Messages)
             Assert.Equal(0, server.ReceivedEmailCount)
-            Assert.True(form.Button1.Enabled And form.ServerAddress.Enabled)
+            Assert.True(form.Button1.Enabled And form.SendButton.Enabled)
         End Using
     End Sub
 End Class
