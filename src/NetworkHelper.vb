@@ -59,7 +59,7 @@ Module NetworkHelper
                 If (C2 And &H20) = 0 Then
                     C3 = Asc(Mid(Text, C1 + 1, 1))
 
-                    DecodeUtf8 = DecodeUtf8 & ChrW(CInt((C2 And &H1F) * 64 + (C3 And &H3F)))
+                    DecodeUtf8 = DecodeUtf8 & ChrW((C2 And &H1F) * 64 + (C3 And &H3F))
                     ' Skips the continuation byte already used; the For loop adds one more.
                     C1 = C1 + 1
 
@@ -67,7 +67,7 @@ Module NetworkHelper
                     C3 = Asc(Mid(Text, C1 + 1, 1))
                     Dim C4 As Integer = Asc(Mid(Text, C1 + 2, 1))
 
-                    DecodeUtf8 = DecodeUtf8 & ChrW(CInt((C2 And &HF) * 16 * 256 + (C3 And &H3F) * 64 + (C4 And &H3F)))
+                    DecodeUtf8 = DecodeUtf8 & ChrW((C2 And &HF) * 16 * 256 + (C3 And &H3F) * 64 + (C4 And &H3F))
                     C1 = C1 + 2
 
                 End If
